@@ -134,8 +134,7 @@ Module solvatixcontrol
     Function genlog()
         Try
             ' Append is off, so each run replaces the previous log.
-            writefile(logloc, "Log generated @ " & TimeOfDay.ToString, False, True)
-            Return True
+            Return writefile(logloc, "Log generated @ " & TimeOfDay.ToString, False, True)
         Catch ex As Exception
             excep_writefile = ex.Message.ToString
             Return False
