@@ -29,11 +29,11 @@ Public Class JobTests
         Dim ErrForm As New faterror()
         ErrForm.modulename = "mkdir"
         ErrForm.exceperror = "Access denied"
-        ErrForm.explanation = "mkdir failed to create the following directory."
+        ErrForm.explanation = "Please check file permissions and try again."
         ErrForm.Show()
         Assert.Contains("mkdir", ErrForm.TextBox1.Text)
         Assert.Contains("Access denied", ErrForm.TextBox1.Text)
-        Assert.Contains("mkdir failed to create the following directory.", ErrForm.TextBox1.Text)
+        Assert.Contains("Please check file permissions and try again.", ErrForm.TextBox1.Text)
         ErrForm.Close()
     End Sub
 
