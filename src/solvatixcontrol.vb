@@ -143,7 +143,8 @@ Module solvatixcontrol
 
     Function initsolvatix()
         ' This must run before genlog, since WriteAllText does not create a missing folder.
-        If doesDirExist(basedir) <> True Then
+        Dim installfound As Boolean = doesDirExist(basedir)
+        If installfound <> True Then
             mkdir(basedir)
         End If
 
@@ -152,7 +153,7 @@ Module solvatixcontrol
         End If
         logsolvatix("solvatix is initialising now. The local time is " & TimeOfDay)
         logsolvatix("Identifying CoreGUI installation....")
-        If doesDirExist("c:\cgui\") Then
+        If installfound Then
             logsolvatix("Identified successfully")
         Else
             logsolvatix("Not identified, this might be a deployment run")
