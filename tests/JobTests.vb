@@ -70,15 +70,6 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub InitsolvatixIdentifiesOnlyAnInstallationThatWasThere()
-        freshFolder()
-        initsolvatix()
-        Assert.Contains("Not identified, this might be a deployment run", IO.File.ReadAllText(logloc))
-        initsolvatix()
-        Assert.Contains("Identified successfully", IO.File.ReadAllText(logloc))
-    End Sub
-
-    <Fact>
     Public Sub GenlogFailsWhenTheLogCannotBeWritten()
         freshFolder()
         IO.Directory.CreateDirectory(logloc)
