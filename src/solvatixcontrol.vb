@@ -1,6 +1,6 @@
 Module solvatixcontrol
     'Startup Variables
-    Dim engineversioe As String = "v1.0.0"
+    Dim engineversion As String = "v1.0.0"
     Dim basedir As String = "C:\cgui\"
 
 

@@ -10,8 +10,8 @@ Public Class ssolvatix
     ''' The steps in initbstrap add up to 75, so with the default Maximum of 100 the bar stops at
     ''' three quarters.
     ''' </summary>
-    Public Sub inc(Optional ByVal e2 As Integer = 1)
-        Me.ProgressBar1.Increment(e2)
+    Public Sub inc(Optional ByVal amount As Integer = 1)
+        Me.ProgressBar1.Increment(amount)
     End Sub
 
     Public Sub pc(Optional ByVal stat As String = "NR")
