@@ -33,7 +33,7 @@ Module solvatixcontrol
                 My.Computer.FileSystem.WriteAllText(filePathwithName, Environment.NewLine & txt2write, appendtoexist)
                 Return True
             Catch ex As Exception
-                excep_writefile = ex.Message.ToString
+                excep_writefile = ex.Message
                 Return False
             End Try
         Else
@@ -41,7 +41,7 @@ Module solvatixcontrol
                 My.Computer.FileSystem.WriteAllText(filePathwithName, txt2write, appendtoexist)
                 Return True
             Catch ex As Exception
-                excep_writefile = ex.Message.ToString
+                excep_writefile = ex.Message
                 Return False
             End Try
         End If
@@ -76,7 +76,7 @@ Module solvatixcontrol
             My.Computer.FileSystem.CreateDirectory(path)
             Return True
         Catch ex As Exception
-            showFatalMSG("mkdir", ex.Message.ToString, "mkdir failed to create the following directory. Please check file permissions and try again.")
+            showFatalMSG("mkdir", ex.Message, "mkdir failed to create the following directory. Please check file permissions and try again.")
             Return False
         End Try
     End Function
@@ -136,7 +136,7 @@ Module solvatixcontrol
             ' Append is off, so each run replaces the previous log.
             Return writefile(logloc, "Log generated @ " & TimeOfDay.ToString, False, True)
         Catch ex As Exception
-            excep_writefile = ex.Message.ToString
+            excep_writefile = ex.Message
             Return False
         End Try
     End Function

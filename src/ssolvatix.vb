@@ -176,21 +176,21 @@ Public Class ssolvatix
         ' that fails is logged and the loop goes on.
         For nol As Integer = 0 To folist.Length - 1
 
-            logsolvatix("[BSTRAP] [initFS] Checking " & folist(nol).ToString)
+            logsolvatix("[BSTRAP] [initFS] Checking " & folist(nol))
 
             If My.Computer.FileSystem.DirectoryExists(folist(nol)) Then
 
-                logsolvatix("[bstrap] [initFS] Checking " & folist(nol).ToString & " completed successfully.")
+                logsolvatix("[bstrap] [initFS] Checking " & folist(nol) & " completed successfully.")
 
             Else
                 Try
                     My.Computer.FileSystem.CreateDirectory(folist(nol))
-                    logsolvatix("Repairing " & folist(nol).ToString)
+                    logsolvatix("Repairing " & folist(nol))
 
 
                 Catch ex As Exception
 
-                    logsolvatix("Failure updating " & folist(nol).ToString)
+                    logsolvatix("Failure updating " & folist(nol))
 
                 End Try
 
